@@ -10,21 +10,21 @@ Public Class Form1
     Private Sub btnUpdateFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdateFiles.Click
         Dim myDocumentsFolder As String
         Dim fileAddress As String
-        Dim newFile As System.IO.FileInfo
+        Dim markerFile As System.IO.FileInfo
 
         myDocumentsFolder = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal)
         ' This must match the path built in btnUninstall_Click. The two handlers agree only
         ' through this literal.
         fileAddress = myDocumentsFolder + "\AccountInfo.txt"
-        newFile = New System.IO.FileInfo(fileAddress)
+        markerFile = New System.IO.FileInfo(fileAddress)
 
 
-        If newFile.Exists Then
+        If markerFile.Exists Then
             MessageBox.Show("Software already installed", "No updates required", MessageBoxButtons.OK)
         Else
             ' Create returns an open stream. Disposing it at once releases the handle, so the
             ' empty marker file can later be deleted without a sharing error.
-            newFile.Create().Dispose()
+            markerFile.Create().Dispose()
             MessageBox.Show("Software installed", "Updates finished", MessageBoxButtons.OK)
 
         End If
@@ -35,14 +35,14 @@ Public Class Form1
     Private Sub btnUninstall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUninstall.Click
         Dim myDocumentsFolder As String
         Dim fileAddress As String
-        Dim newFile As System.IO.FileInfo
+        Dim markerFile As System.IO.FileInfo
 
         myDocumentsFolder = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal)
         fileAddress = myDocumentsFolder + "\AccountInfo.txt"
-        newFile = New System.IO.FileInfo(fileAddress)
+        markerFile = New System.IO.FileInfo(fileAddress)
 
-        If newFile.Exists Then
-            newFile.Delete()
+        If markerFile.Exists Then
+            markerFile.Delete()
             MessageBox.Show("Software uninstalled", "Program Deleted", MessageBoxButtons.OK)
 
         Else
